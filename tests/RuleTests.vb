@@ -1,0 +1,36 @@
+' The rules that adding a song rests on: required fields, unique numbers and the lowest free
+' number for each machine type.
+Public Class RuleTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyRequiredFieldShowsAMessageAndAddsNothing()
+        Dim song As SongInformation = OpenSongInformation()
+        FillRequired(song, "2000", "")
+        Assert.Equal(1, MessagesShownBy(AddressOf song.Writen_OK_Button.PerformClick))
+        Assert.Equal(4, Forms.SongManager.MDS.Tables(0).Rows.Count)
+        Assert.False(song.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub ANumberAlreadyTakenShowsAMessageAndClearsTheNumber()
+        Dim song As SongInformation = OpenSongInformation()
+        FillRequired(song, "01003", "甜蜜蜜")
+        Assert.Equal(1, MessagesShownBy(AddressOf song.Writen_OK_Button.PerformClick))
+        Assert.Equal("", song.Song_Number.Text)
+        Assert.Equal(4, Forms.SongManager.MDS.Tables(0).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TheSongRequestMachineGetsTheLowestFreeFiveDigitNumber()
+        Dim song As SongInformation = OpenSongInformation()
+        song.machineType.Text = "點歌機"
+        song.System_Default_Button.PerformClick()
+        Assert.Equal("10003", song.Song_Number.Text)
+    End Sub
+
+End Class
