@@ -84,29 +84,33 @@ Public Class SongInformation
 
         End If
 
-        If Me.Song_Type.Text = "國語歌曲" Then
+        ' A chosen list item carries its zone prefix ("第七區  英語歌曲"); only the name after it counts.
+        Dim Song_Type_Text As String = Me.Song_Type.Text
+        If Me.Song_Type.Items.Contains(Song_Type_Text) Then Song_Type_Text = Song_Type_Text.Substring(Song_Type_Text.LastIndexOf(" ") + 1)
+
+        If Song_Type_Text = "國語歌曲" Then
             Song_Type_Int = 1
-        ElseIf Me.Song_Type.Text = "台語歌曲" Then
+        ElseIf Song_Type_Text = "台語歌曲" Then
             Song_Type_Int = 2
-        ElseIf Me.Song_Type.Text = "客語歌曲" Then
+        ElseIf Song_Type_Text = "客語歌曲" Then
             Song_Type_Int = 3
-        ElseIf Me.Song_Type.Text = "粵語歌曲" Then
+        ElseIf Song_Type_Text = "粵語歌曲" Then
             Song_Type_Int = 4
-        ElseIf Me.Song_Type.Text = "大陸歌曲" Then
+        ElseIf Song_Type_Text = "大陸歌曲" Then
             Song_Type_Int = 5
-        ElseIf Me.Song_Type.Text = "日語歌曲" Then
+        ElseIf Song_Type_Text = "日語歌曲" Then
             Song_Type_Int = 6
-        ElseIf Me.Song_Type.Text = "英語歌曲" Then
+        ElseIf Song_Type_Text = "英語歌曲" Then
             Song_Type_Int = 7
-        ElseIf Me.Song_Type.Text = "童謠歌曲" Then
+        ElseIf Song_Type_Text = "童謠歌曲" Then
             Song_Type_Int = 8
-        ElseIf Me.Song_Type.Text = "其他歌曲" Then
+        ElseIf Song_Type_Text = "其他歌曲" Then
             Song_Type_Int = 9
 
         End If
 
         Dim Word As Integer
-        If Me.Song_Type.Text = "英語歌曲" Then
+        If Song_Type_Text = "英語歌曲" Then
             Word = 0
         Else
             Word = Len(Me.Song_Name.Text)

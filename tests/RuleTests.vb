@@ -1,5 +1,5 @@
-' The rules that adding a song rests on: required fields, unique numbers and the lowest free
-' number for each machine type.
+' The rules that adding a song rests on: required fields, unique numbers, the lowest free
+' number for each machine type, and the song type codes.
 Public Class RuleTests
     Implements IDisposable
 
@@ -31,6 +31,17 @@ Public Class RuleTests
         song.machineType.Text = "點歌機"
         song.System_Default_Button.PerformClick()
         Assert.Equal("10003", song.Song_Number.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ASongTypeChosenFromItsListGivesItsCode()
+        Dim song As SongInformation = OpenSongInformation()
+        FillRequired(song, "2000", "Yesterday")
+        song.Song_Type.SelectedItem = "第七區  英語歌曲"
+        song.Writen_OK_Button.PerformClick()
+        Dim added As DataRow = Forms.SongManager.MDS.Tables(0).Rows(4)
+        Assert.Equal(7.0, CDbl(added("歌曲種類")))
+        Assert.Equal(0.0, CDbl(added("字數")))
     End Sub
 
 End Class
