@@ -49,7 +49,7 @@ Friend Module Helpers
         song.Song_Type.Text = "國語歌曲"
     End Sub
 
-    ' Counts the message boxes that the action shows, closing each.
+    ' 1 when the action shows a message box (which is then closed), else 0; only the first is answered.
     Friend Function MessagesShownBy(ByVal action As Action) As Integer
         Dim shown As Integer
         AnswerNextDialog(Sub(box)
