@@ -138,9 +138,12 @@ Public Class SongInformation
         If Me.Song_Number.Text = "" Or Me.Song_Name.Text = "" Or Me.Media_Type.Text = "" Or Me.Song_Type.Text = "" Then
             MessageBox.Show("請檢查必填欄位是否有留空白。")
 
+        ElseIf Me.Song_Number.Text Like "*[!0-9]*" Then
+            MessageBox.Show("歌曲編號只能輸入數字，請重新輸入，或利用系統自行產生。")
+
         Else
             ' The number goes into the filter unquoted and is compared as a number, so the field
-            ' must hold digits only. For example, "01001" finds the row numbered 1001.
+            ' holds digits only (checked above). For example, "01001" finds the row numbered 1001.
             nr_Check = SongManager.MDS.Tables(0).Select("歌曲編號=" + Me.Song_Number.Text)
             ' Nothing converts to Integer 0 here, so this branch runs when any row already has
             ' this number.

@@ -44,6 +44,8 @@ Public Class SongManager
             ' Only the sheet named Sheet1 is read, and the same sheet is written back on save.
             MyOleDb_cmd = New OleDbCommand("Select * from [Sheet1$]", MyOleDb_cn)
             MyData = New OleDbDataAdapter(MyOleDb_cmd)
+            ' Fill would add these rows to those of a file opened before, so that table goes first.
+            MDS.Tables.Clear()
             MyData.Fill(MDS)
             sBS.DataSource = MDS.Tables(0)
             DataView.DataSource = sBS
@@ -58,10 +60,15 @@ Public Class SongManager
     End Sub
 
     Private Sub DeleteSong_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteSong_Button.Click
+        If DataView.CurrentCell Is Nothing Then Exit Sub
         Dim i As Integer = DataView.CurrentCell.RowIndex
+        ' A sorted grid's index is not the table's, so the row that the grid row shows is removed,
+        ' whether or not the grid has deleted it already.
+        Dim Song As DataRow = CType(DataView.Rows(i).DataBoundItem, DataRowView).Row
         DataView.Rows.RemoveAt(i)
         sBS.ResetBindings(True)
-        MDS.Tables(0).Rows.RemoveAt(i)
+        Song.Delete()
+        MDS.Tables(0).AcceptChanges()
         deleteCount = deleteCount + 1
         nMDS = MDS
     End Sub
@@ -71,6 +78,7 @@ Public Class SongManager
         ' This assigns the same DataSet object, not a copy. nMDS and MDS always refer to one
         ' DataSet.
         nMDS = MDS
+        If nMDS.Tables.Count = 0 Then Exit Sub
         ' Copy gives a separate table, so the export reads a snapshot that is not tied to the grid
         ' binding.
         Dim nDT As DataTable = nMDS.Tables(0).Copy
@@ -123,7 +131,9 @@ Public Class SongManager
             Excel = CreateObject("Excel.Application")
             Book = Excel.workbooks.open(Open_File)
             WorkSheet = Book.sheets("Sheet1")
-            For Column = 1 To nDT.Columns.Count() - 1
+            ' The sheet is emptied first, so rows left from a longer list do not stay after the songs.
+            WorkSheet.UsedRange.ClearContents()
+            For Column = 1 To nDT.Columns.Count()
                 If nMDS.Tables(0).Columns(Column - 1).Caption.ToString = "歌曲編號" Then
                     WorkSheet.cells(1, Column) = "歌曲編號"
                 ElseIf nMDS.Tables(0).Columns(Column - 1).Caption.ToString <> "歌曲編號" Then
@@ -138,6 +148,7 @@ Public Class SongManager
                     WorkSheet.cells(Row + 2, Column + 1) = nDT.Rows(Row).Item(Column)
                 Next
             Next
+            Book.Close(SaveChanges:=True)
             Excel.quit
             ' Dropping the COM references before collecting lets the Excel process be released.
             WorkSheet = Nothing

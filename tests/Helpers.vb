@@ -28,12 +28,23 @@ Friend Module Helpers
                          End Sub)
     End Sub
 
+    ' Opens a copy of the sample, as the save job writes into the workbook.
     Friend Function OpenSampleDatabase() As SongManager
+        Dim copy As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xls")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "songs.xls"), copy)
+        Return OpenDatabase(copy)
+    End Function
+
+    Friend Function OpenDatabase(ByVal fileName As String) As SongManager
         Dim manager As SongManager = Forms.SongManager
         manager.Show()
-        ChooseFile(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "songs.xls"))
+        ChooseFile(fileName)
         manager.OFD_Button.PerformClick()
         Return manager
+    End Function
+
+    Friend Function SongNumbers(ByVal manager As SongManager) As Object()
+        Return manager.MDS.Tables(0).Rows.Cast(Of DataRow)().Select(Function(row) row(0)).ToArray()
     End Function
 
     Friend Function OpenSongInformation() As SongInformation

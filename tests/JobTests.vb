@@ -41,6 +41,13 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub OpeningAFileAgainReplacesTheRows()
+        Dim manager As SongManager = OpenSampleDatabase()
+        OpenDatabase(manager.OpenDataBase.FileName)
+        Assert.Equal(4, manager.DataView.Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub AddSongAppendsARowInColumnOrder()
         Dim song As SongInformation = OpenSongInformation()
         Dim manager As SongManager = Forms.SongManager
@@ -88,7 +95,25 @@ Public Class JobTests
         manager.DataView.CurrentCell = manager.DataView.Rows(1).Cells(0)
         manager.DeleteSong_Button.PerformClick()
         Assert.Equal(3, manager.DataView.Rows.Count)
-        Assert.Equal(New Object() {1001.0, 10001.0, 10002.0}, manager.MDS.Tables(0).Rows.Cast(Of DataRow)().Select(Function(row) row(0)))
+        Assert.Equal(New Object() {1001.0, 10001.0, 10002.0}, SongNumbers(manager))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteInASortedGridRemovesTheSelectedSong()
+        Dim manager As SongManager = OpenSampleDatabase()
+        manager.DataView.Sort(manager.DataView.Columns(1), ComponentModel.ListSortDirection.Ascending)
+        manager.DataView.CurrentCell = manager.DataView.Rows(0).Cells(0)
+        manager.DeleteSong_Button.PerformClick()
+        Assert.Equal(New Object() {1001.0, 1003.0, 10002.0}, SongNumbers(manager))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteAndSaveDoNothingBeforeAFileIsOpened()
+        Dim manager As SongManager = Forms.SongManager
+        manager.Show()
+        manager.DeleteSong_Button.PerformClick()
+        manager.SaveSong_Button.PerformClick()
+        Assert.Equal(0, manager.DataView.Rows.Count)
     End Sub
 
     <Fact>
@@ -106,6 +131,19 @@ Public Class JobTests
                       "10001;Yesterday;The Beatles;Paul McCartney;Paul McCartney;1;7;0;2;VCD;3;0;0;;;;@",
                       "10002;愛拼才會贏;葉啟田;陳百潭;陳百潭;1;2;5;1;MP3;1;0;0;;;;@",
                       "</songlist>"}, File.ReadAllLines(fileName, Encoding.Unicode))
+        File.Delete(fileName)
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheSongsBackIntoTheWorkbook()
+        Dim manager As SongManager = OpenSampleDatabase()
+        manager.DataView.CurrentCell = manager.DataView.Rows(1).Cells(0)
+        manager.DeleteSong_Button.PerformClick()
+        Dim fileName As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
+        ChooseFile(fileName)
+        manager.SaveSong_Button.PerformClick()
+        OpenDatabase(manager.OpenDataBase.FileName)
+        Assert.Equal(New Object() {1001.0, 10001.0, 10002.0}, SongNumbers(manager))
         File.Delete(fileName)
     End Sub
 

@@ -1,5 +1,5 @@
-' The rules that adding a song rests on: required fields, unique numbers, the lowest free
-' number for each machine type, and the song type codes.
+' The rules that adding a song rests on: required fields, song numbers of digits only and
+' unique, the lowest free number for each machine type, and the song type codes.
 Public Class RuleTests
     Implements IDisposable
 
@@ -8,9 +8,11 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub AnEmptyRequiredFieldShowsAMessageAndAddsNothing()
+    Public Sub AnEmptyRequiredFieldOrANumberWithLettersShowsAMessageAndAddsNothing()
         Dim song As SongInformation = OpenSongInformation()
         FillRequired(song, "2000", "")
+        Assert.Equal(1, MessagesShownBy(AddressOf song.Writen_OK_Button.PerformClick))
+        FillRequired(song, "A12", "甜蜜蜜")
         Assert.Equal(1, MessagesShownBy(AddressOf song.Writen_OK_Button.PerformClick))
         Assert.Equal(4, Forms.SongManager.MDS.Tables(0).Rows.Count)
         Assert.False(song.IsDisposed)
