@@ -14,7 +14,7 @@ Public Class SongManager
     Public sBS As New BindingSource
     Public mDT As New DataTable
     Dim deleteCount, addCount As Integer
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SongManager_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This leaves 35 pixels of width and 110 of height for the buttons and the status strip.
         DataView.Size = New System.Drawing.Size(Me.Width - 35, Me.Height - 110)
         SongInformation.Close()
