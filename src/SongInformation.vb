@@ -189,20 +189,20 @@ Public Class SongInformation
 
     Private Sub System_Default_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles System_Default_Button.Click
 
-        Dim t1 As Integer
-        Dim t2 As Integer
+        Dim First_Number As Integer
+        Dim Last_Number As Integer
 
         If Me.machineType.Text = "公播機" Then
-            t1 = 1001
-            t2 = 9999
+            First_Number = 1001
+            Last_Number = 9999
         ElseIf Me.machineType.Text = "點歌機" Then
-            t1 = 10001
-            t2 = 99999
+            First_Number = 10001
+            Last_Number = 99999
         End If
 
         ' Lowest free number wins. If the whole range is taken, the field is left unchanged. With
         ' no machine type chosen, both bounds stay 0 and only 0 is tried.
-        For i As Integer = t1 To t2
+        For i As Integer = First_Number To Last_Number
             Dim check_No As DataRow() = SongManager.MDS.Tables(0).Select("歌曲編號=" & i)
             ' Nothing is 0 here, so this is true only when no row uses number i.
             If check_No.Length <= Nothing Then
