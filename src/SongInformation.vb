@@ -145,9 +145,7 @@ Public Class SongInformation
             ' The number goes into the filter unquoted and is compared as a number, so the field
             ' holds digits only (checked above). For example, "01001" finds the row numbered 1001.
             nr_Check = SongManager.MDS.Tables(0).Select("歌曲編號=" + Me.Song_Number.Text)
-            ' Nothing converts to Integer 0 here, so this branch runs when any row already has
-            ' this number.
-            If nr_Check.Length > Nothing Then
+            If nr_Check.Length > 0 Then
                 MessageBox.Show("您輸入的歌曲編號" + Me.Song_Number.Text + "已存在，請重新輸入，或利用系統自行產生。")
                 ' The number is cleared so a new one must be typed or generated.
                 Me.Song_Number.Text = ""
@@ -204,8 +202,7 @@ Public Class SongInformation
         ' no machine type chosen, both bounds stay 0 and only 0 is tried.
         For i As Integer = First_Number To Last_Number
             Dim check_No As DataRow() = SongManager.MDS.Tables(0).Select("歌曲編號=" & i)
-            ' Nothing is 0 here, so this is true only when no row uses number i.
-            If check_No.Length <= Nothing Then
+            If check_No.Length <= 0 Then
                 Me.Song_Number.Text = i
                 ' Four-digit numbers get a leading zero, so 1001 becomes "01001". Five-digit
                 ' numbers are shown as they are.
