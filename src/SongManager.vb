@@ -1,5 +1,4 @@
 Imports System.Data.OleDb
-Imports System.IO.File
 Imports System.IO
 
 Public Class SongManager
@@ -93,8 +92,7 @@ Public Class SongManager
         SaveDataBase.InitialDirectory = "C:\"
         SaveDataBase.RestoreDirectory = True
         If SaveDataBase.ShowDialog = Windows.Forms.DialogResult.OK Then
-            FilterSet = SaveDataBase.FileName
-            Dim mFS As New System.IO.FileStream(FilterSet, IO.FileMode.Create, _
+            Dim mFS As New System.IO.FileStream(SaveDataBase.FileName, IO.FileMode.Create, _
             IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
             Using mSW As New StreamWriter(mFS, System.Text.Encoding.Unicode)
                 mSW.Write("<songlist>")
@@ -102,10 +100,10 @@ Public Class SongManager
                 For Each nC In nDT.Columns
                     ' Only the song-number caption gets a "#" prefix in the header line. Every
                     ' caption is followed by ";".
-                    If nC.Caption.ToString = "歌曲編號" Then
+                    If nC.Caption = "歌曲編號" Then
                         mSW.Write("#")
                         mSW.Write(nC.Caption & ";")
-                    ElseIf nC.Caption.ToString <> "歌曲編號" Then
+                    ElseIf nC.Caption <> "歌曲編號" Then
                         mSW.Write(nC.Caption & ";")
                     End If
                 Next
@@ -127,16 +125,15 @@ Public Class SongManager
                 Next
                 mSW.Write("</songlist>")
             End Using
-            Excel = New Object
             Excel = CreateObject("Excel.Application")
             Book = Excel.workbooks.open(Open_File)
             WorkSheet = Book.sheets("Sheet1")
             ' The sheet is emptied first, so rows left from a longer list do not stay after the songs.
             WorkSheet.UsedRange.ClearContents()
             For Column = 1 To nDT.Columns.Count()
-                If nMDS.Tables(0).Columns(Column - 1).Caption.ToString = "歌曲編號" Then
+                If nMDS.Tables(0).Columns(Column - 1).Caption = "歌曲編號" Then
                     WorkSheet.cells(1, Column) = "歌曲編號"
-                ElseIf nMDS.Tables(0).Columns(Column - 1).Caption.ToString <> "歌曲編號" Then
+                ElseIf nMDS.Tables(0).Columns(Column - 1).Caption <> "歌曲編號" Then
                     WorkSheet.cells(1, Column) = nMDS.Tables(0).Columns(Column - 1).Caption
                 End If
             Next
